@@ -10,6 +10,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class passwords_shared_addplwizardprivate_aspx
         Inherits Global.passwords_shared_addplwizardprivate
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
 

@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
-# Builds the site into src/bin (and the tests into tests/bin), and copies the npm packages' scripts into src/App_JScript.
+# Builds the site into src/bin, and copies the npm packages' scripts into src/App_JScript.
 set -euo pipefail
 cd "$(dirname "$0")"
 npm ci --no-audit --no-fund --loglevel=error
 cp node_modules/jquery/dist/jquery.min.js src/App_JScript/jquery-3.4.1.min.js
-dotnet build tests/Tests.vbproj -nologo -v quiet
+dotnet build src/App.vbproj -nologo -v quiet

@@ -4,6 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 ./build.sh
+dotnet build tests/Tests.vbproj -nologo -v quiet
 
 work=$(mktemp -d)
 cp -r src "$work/site"

@@ -12,8 +12,13 @@ RUN_DIR=${RUN_DIR:-$PWD/.run}
 mkdir -p "$RUN_DIR"
 for pidfile in "$RUN_DIR"/*.pid; do
     [ -f "$pidfile" ] || continue
-    kill "$(cat "$pidfile")" 2>/dev/null || true
+    pid=$(cat "$pidfile")
     rm -f "$pidfile"
+    kill "$pid" 2>/dev/null || true
+    for _ in $(seq 50); do
+        kill -0 "$pid" 2>/dev/null && [[ "$(ps -o stat= -p "$pid")" != Z* ]] || break
+        sleep 0.1
+    done
 done
 [ "${1:-}" != stop ] || exit 0
 

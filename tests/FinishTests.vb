@@ -33,8 +33,8 @@ Public Class FinishTests
 
     <Fact>
     Public Sub AListTwoFoldersDownTheNodeIDGetsItsTreePathAndFolderAccess()
-        Dim browser As Browser = Browser.OpenWizard()
-        ' Signed in, the user opens the wizard on a folder
+        ' A browser with no session opens the wizard on a folder, through sign-in
+        Dim browser As New Browser
         browser.Open("?NodeID=2")
 
         CreateList(browser, "Web Server Logins", "0")

@@ -2,10 +2,10 @@ Namespace Passwordstate
 
     Public Class Common
 
-        ' Redirects a browser whose session has no signed-in user to the sign-in page, which sends it back to strPath.
+        ' Redirects a browser whose session has no signed-in user to the sign-in page, which sends it back to strPath with the request's query.
         Public Shared Sub QuerySessionStatus(ByVal strPath As String)
             If CStr(HttpContext.Current.Session("UserID")) = "" Then
-                HttpContext.Current.Response.Redirect("~/signin.aspx?ReturnUrl=" & HttpUtility.UrlEncode(strPath))
+                HttpContext.Current.Response.Redirect("~/signin.aspx?ReturnUrl=" & HttpUtility.UrlEncode(strPath & HttpContext.Current.Request.Url.Query))
             End If
         End Sub
 

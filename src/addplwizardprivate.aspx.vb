@@ -347,6 +347,7 @@ Public Class passwords_shared_addplwizardprivate
                 ImageComboBox.Items(intIndex).Selected = True
                 ImageComboBox.Width = CInt("430")
                 NodeImage.ImageUrl = ImageComboBox.SelectedItem.ImageUrl
+                NodeImage.Visible = True
                 Exit For
             End If
         Next

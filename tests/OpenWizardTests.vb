@@ -40,6 +40,7 @@ Public Class OpenWizardTests
     <Fact>
     Public Sub ChoosingATemplateShowsItsDescriptionAndImage()
         Dim browser As Browser = Browser.OpenWizard()
+        browser.PostBack("ImageComboBox", "", "ImageComboBox", "")
 
         browser.PostBack("CopyTemplate", "", "CopyTemplate", "2")
         Assert.Equal("Logins for web sites, with their URLs.", browser.Text("TemplateDescription"))

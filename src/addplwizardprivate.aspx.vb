@@ -286,6 +286,7 @@ Public Class passwords_shared_addplwizardprivate
         PasswordListDescriptionLabel.Text = HttpUtility.HtmlEncode(Description.Text)
         TemplateLabel.Text = HttpUtility.HtmlEncode(CopyTemplate.SelectedItem.Text)
         PasswordListImage.ImageUrl = NodeImage.ImageUrl
+        PasswordListImage.Visible = ImageComboBox.SelectedValue <> ""
     End Sub
 
     Public Sub FinishButton_Click()

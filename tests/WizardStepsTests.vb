@@ -16,13 +16,15 @@ Public Class WizardStepsTests
     End Sub
 
     <Fact>
-    Public Sub TheNavigationBarShowsAnEmptyNameInRed()
+    Public Sub TheNavigationBarShowsAnEmptyNameInRedAndNoImage()
         Dim browser As Browser = Browser.OpenWizard()
+        browser.PostBack("ImageComboBox", "", "ImageComboBox", "")
 
         browser.PostBack("RadWizard1", "1", "PasswordList", "")
 
         Assert.Equal("Not specified - please name your Password List", browser.Text("PasswordListLabel"))
         Assert.Equal("color:Red;", browser.Attribute("PasswordListLabel", "style"))
+        Assert.Null(browser.Attribute("PasswordListImage", "src"))
         Assert.Contains("<div class=""confirmation"" style=""text-align: left;"">", browser.Html)
     End Sub
 

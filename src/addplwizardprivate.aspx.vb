@@ -83,7 +83,7 @@ Public Class passwords_shared_addplwizardprivate
                 LinkToTemplate.ToolTip = "A System Settings is preventing you from changing this option."
             End If
 
-            Dim strPrincipal As String = CStr(Session("FirstName") & " " & Session("Surname") & " (Admin)")
+            Dim strPrincipal As String = Session("FirstName") & " " & Session("Surname") & " (Admin)"
             PermissionsLabel.Text = HttpUtility.HtmlEncode(strPrincipal)
 
             If Session("PassiveNode") = True Then
@@ -183,7 +183,7 @@ Public Class passwords_shared_addplwizardprivate
             Dim strScript As String
 
             strScript = "disableNextButton();"
-            System.Web.UI.ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow", strScript.ToString(), True)
+            System.Web.UI.ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow", strScript, True)
         End If
 
     End Sub
@@ -201,10 +201,10 @@ Public Class passwords_shared_addplwizardprivate
                 ImageComboBox.Items(x).Selected = True
 
                 If ImageComboBox.SelectedValue = "" Then
-                    ImageComboBox.Width = CInt("450")
+                    ImageComboBox.Width = 450
                     NodeImage.Visible = False
                 Else
-                    ImageComboBox.Width = CInt("430")
+                    ImageComboBox.Width = 430
                     NodeImage.ImageUrl = ImageComboBox.SelectedItem.ImageUrl
                     NodeImage.Visible = True
                 End If
@@ -236,16 +236,16 @@ Public Class passwords_shared_addplwizardprivate
             ' Check for proper file extension - we dont want to allow .aspx or .html etc as these could be used to hack the system
             If extensions.IndexOf(foundFile.Extension) >= 0 Then
                 Dim comboItem As RadComboBoxItem = New RadComboBoxItem
-                comboItem.Text = foundFile.Name.ToString().ToLower()
-                comboItem.Value = foundFile.Name.ToString().ToLower()
-                If strImageFileName.ToString().ToLower() = foundFile.Name.ToString().ToLower() Then
+                comboItem.Text = foundFile.Name.ToLower()
+                comboItem.Value = foundFile.Name.ToLower()
+                If strImageFileName.ToLower() = foundFile.Name.ToLower() Then
                     comboItem.Selected = True
-                    NodeImage.ImageUrl = "/images/LookupImages/" & foundFile.Name.ToString().ToLower()
+                    NodeImage.ImageUrl = "/images/LookupImages/" & foundFile.Name.ToLower()
                     ImageSelected = True
                 Else
                     comboItem.Selected = False
                 End If
-                comboItem.ImageUrl = "/images/LookupImages/" & foundFile.Name.ToString().ToLower()
+                comboItem.ImageUrl = "/images/LookupImages/" & foundFile.Name.ToLower()
                 ImageComboBox.Items.Insert(cnt, comboItem)
                 cnt = cnt + 1
             End If
@@ -260,10 +260,10 @@ Public Class passwords_shared_addplwizardprivate
     Protected Sub ImageComboBox_SelectedIndexChanged(ByVal o As Object, ByVal e As RadComboBoxSelectedIndexChangedEventArgs) Handles ImageComboBox.SelectedIndexChanged
         ' Show the newly selected Image in the textbox
         If ImageComboBox.SelectedValue = "" Then
-            ImageComboBox.Width = CInt("450")
+            ImageComboBox.Width = 450
             NodeImage.Visible = False
         Else
-            ImageComboBox.Width = CInt("430")
+            ImageComboBox.Width = 430
             NodeImage.ImageUrl = ImageComboBox.SelectedItem.ImageUrl
             NodeImage.Visible = True
         End If
@@ -272,7 +272,7 @@ Public Class passwords_shared_addplwizardprivate
     Public Sub CancelButton_Click()
         Dim strScript As String = "CancelButtonClicked();"
 
-        System.Web.UI.ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow2", strScript.ToString(), True)
+        System.Web.UI.ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow2", strScript, True)
     End Sub
 
     Public Sub NextButton_Click()
@@ -336,7 +336,7 @@ Public Class passwords_shared_addplwizardprivate
             strEncryptedQueryString = Passwordstate.Crypto.XOREncryption("9119", CStr(intPasswordListID))
 
             strScript = "PasswordListSaved(" & intPasswordListID & ", '" & strEncryptedQueryString & "');"
-            System.Web.UI.ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow", strScript.ToString(), True)
+            System.Web.UI.ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow", strScript, True)
         End If
     End Sub
 
@@ -346,7 +346,7 @@ Public Class passwords_shared_addplwizardprivate
         For intIndex = 0 To ImageComboBox.Items.Count - 1
             If ImageComboBox.Items(intIndex).ImageUrl = CopyTemplate.SelectedItem.ImageUrl Then
                 ImageComboBox.Items(intIndex).Selected = True
-                ImageComboBox.Width = CInt("430")
+                ImageComboBox.Width = 430
                 NodeImage.ImageUrl = ImageComboBox.SelectedItem.ImageUrl
                 NodeImage.Visible = True
                 Exit For
@@ -368,7 +368,7 @@ Public Class passwords_shared_addplwizardprivate
         End If
 
         Dim strScript As String = "displayPopupMessage('Setting Successfully Saved...');"
-        System.Web.UI.ScriptManager.RegisterStartupScript(Me, Me.GetType(), "SettingSaved", strScript.ToString(), True)
+        System.Web.UI.ScriptManager.RegisterStartupScript(Me, Me.GetType(), "SettingSaved", strScript, True)
     End Sub
 
 End Class

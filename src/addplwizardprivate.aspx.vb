@@ -189,15 +189,15 @@ Public Class passwords_shared_addplwizardprivate
     End Sub
 
     Sub SelectCustomImageType()
-        Dim strImageFileName As String = ""
+        Dim strTemplateID As String = ""
 
-        ' Which image is selected
-        strImageFileName = CopyTemplate.SelectedValue
+        ' Which template is selected
+        strTemplateID = CopyTemplate.SelectedValue
 
         ' Select that Image in the Images ComboBox
         Dim x As Integer = 0
         For x = 0 To ImageComboBox.Items.Count - 1
-            If strImageFileName <> "" AndAlso ImageComboBox.Items(x).ImageUrl = CopyTemplate.SelectedItem.ImageUrl Then
+            If strTemplateID <> "" AndAlso ImageComboBox.Items(x).ImageUrl = CopyTemplate.SelectedItem.ImageUrl Then
                 ImageComboBox.Items(x).Selected = True
 
                 If ImageComboBox.SelectedValue = "" Then

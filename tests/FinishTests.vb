@@ -1,4 +1,4 @@
-' Job 5: Finish creates the private password list; and the rules it rests on.
+' Finish creates the private password list; and the rules it rests on.
 Public Class FinishTests
 
     ' Fills in the details and goes through Next to Finish, as a person does.

@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' Jobs 1 to 3: open the wizard, choose a template, choose an image; and the rules they rest on.
+' Opening the wizard, choosing a template and choosing an image; and the rules they rest on.
 Public Class OpenWizardTests
 
     <Fact>

@@ -1,4 +1,4 @@
-' Jobs 4, 6 and 7: review the details, cancel, stop using the wizard; and the page's head script.
+' Reviewing the details, cancelling and no longer using the wizard; and the page's head script.
 Public Class WizardStepsTests
 
     <Fact>
